@@ -1,12 +1,12 @@
 Public Class frmMain
 
-    Private 处理前数组, 处理中数组, 处理后数组 As ArrayList
+    Private 处理前数组, 处理中数组, 处理后数组 As New ArrayList
     Private 处理编号 As Integer
     Private 抽取成功 As Boolean
     Private 是否打印 As Boolean
-    Private basepath As String
-    Private pr As frmPrint
-    Private bbsj As frmBBSJ
+    Private basepath As String = My.Application.Info.DirectoryPath
+    Private pr As New frmPrint
+    Private bbsj As New frmBBSJ
     Private rp As FastReport.Report
 
     ''' <summary>
@@ -39,7 +39,7 @@ Public Class frmMain
             Return
         Else
             Timer1.Enabled = False
-            Dim strTmp() As String = Split(处理中数组(处理编号), ":")  '取出数字和序号
+            Dim strTmp() As String = Split(处理中数组(处理编号), ":", 2)  '取出数字和序号
             处理后数组.Remove(strTmp(1))
             lst处理中数据.Items.Clear()  '清空当前数据
             处理中数组 = New ArrayList  '重新赋值
@@ -69,7 +69,7 @@ Public Class frmMain
                 rp = New FastReport.Report()
                 rp.Password = "REPORT_PASSWORD_PLACEHOLDER"
                 rp.Preview = pr.previewControl
-                rp.Load(basepath & "\RptRes\HKD_MYDZ.frx")
+                rp.Load(basepath & "/RptRes/HKD_MYDZ.frx")
                 rp.RegisterData(ds, "Table1")
                 rp.Prepare()
                 rp.ShowPrepared()
@@ -80,7 +80,7 @@ Public Class frmMain
 
             ' 处理前数组 never shrinks after setup, so the difference is the number drawn. For example,
             ' 10 entries with 3 left gives 7 drawn and a current count of 8.
-            labXX.Text = "当前抽签数量：" & 处理前数组.Count - 处理后数组.Count + 1 & "，已抽出" & 处理前数组.Count - 处理后数组.Count & "/000 剩余" & 处理前数组.Count & "个"
+            labXX.Text = "当前抽签数量：" & 处理前数组.Count - 处理后数组.Count + 1 & "，已抽出" & 处理前数组.Count - 处理后数组.Count & "/000 剩余" & 处理后数组.Count & "个"
 
             btnKS.Text = "开始"
             ' This is true only when 处理后数组 is empty, meaning every entry has been drawn.
@@ -104,7 +104,7 @@ Public Class frmMain
         If 处理编号 >= 处理中数组.Count Then
             处理编号 = 0
         End If
-        labBQ.Text = Split(处理中数组(处理编号), ":")(1)
+        labBQ.Text = Split(处理中数组(处理编号), ":", 2)(1)
         labXX.Text = "当前抽签数量：" & 处理前数组.Count - 处理后数组.Count + 1 & "，已抽出0个/剩余0个"
         Application.DoEvents()
     End Sub
@@ -165,12 +165,17 @@ Public Class frmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub 编辑报表(sender As Object, e As KeyEventArgs)
+    Private Sub 编辑报表(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F5 Then
-            ' rp is assigned only when a ticket is printed, so this needs a prior print.
+            If rp Is Nothing Then
+                rp = New FastReport.Report()
+                rp.Load(basepath & "/RptRes/HKD_MYDZ.frx")
+            End If
+            If bbsj.IsDisposed Then bbsj = New frmBBSJ
             bbsj.Designer1.Report = rp
             rp.Designer = bbsj.Designer1
             rp.Designer.Show()
+            bbsj.Show()
         End If
     End Sub
 
@@ -180,11 +185,11 @@ Public Class frmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub 加载事件设置(sender As Object, e As EventArgs)
+    Private Sub 加载事件设置(sender As Object, e As EventArgs) Handles MyBase.Load
         '设置背景
-        If System.IO.File.Exists(basepath & "\RptRes\照片背景.bmp") Then
+        If System.IO.File.Exists(basepath & "/RptRes/照片背景.bmp") Then
             ' Image.FromFile keeps the bitmap file locked while the image is in use.
-            BackgroundImage = Image.FromFile(basepath & "\RptRes\照片背景.bmp")
+            BackgroundImage = Image.FromFile(basepath & "/RptRes/照片背景.bmp")
         End If
     End Sub
 
