@@ -2,7 +2,6 @@
 ' Load reads an .frx template as XML, Prepare fills the text objects' [Table.Column] expressions,
 ' a page per row of each data band's source, ShowPrepared puts the pages into the preview control,
 ' and Print hands them to a stand-in printer, standard output. The designer shows the template.
-Imports System.Text.RegularExpressions
 
 Namespace FastReport
     Public Class Report
