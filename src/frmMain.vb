@@ -6,7 +6,7 @@ Public Class frmMain
     Private 是否打印 As Boolean
     Private basepath As String = My.Application.Info.DirectoryPath
     Private pr As New frmPrint
-    Private bbsj As New frmBBSJ
+    Private bbsj As frmBBSJ
     Private rp As FastReport.Report
 
     ''' <summary>
@@ -171,7 +171,7 @@ Public Class frmMain
                 rp = New FastReport.Report()
                 rp.Load(basepath & "/RptRes/HKD_MYDZ.frx")
             End If
-            If bbsj.IsDisposed Then bbsj = New frmBBSJ
+            If bbsj Is Nothing OrElse bbsj.IsDisposed Then bbsj = New frmBBSJ
             bbsj.Designer1.Report = rp
             rp.Designer = bbsj.Designer1
             rp.Designer.Show()
