@@ -144,6 +144,7 @@ Public Class frmMain
                 处理后数组.Add(obj)
             Next
         End If
+        frm设置.Dispose()
         lst处理中数据.Items.Clear()
         lst处理后数据.Items.Clear()
         labBQ.Text = "000"
