@@ -26,7 +26,7 @@ Partial Class frmMain
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.labXX = New CCWin.SkinControl.SkinLabel()
         Me.btnSZ = New CCWin.SkinControl.SkinButton()
-        Me.SkinButton2 = New CCWin.SkinControl.SkinButton()
+        Me.btnGY = New CCWin.SkinControl.SkinButton()
         Me.btnKS = New CCWin.SkinControl.SkinButton()
         Me.labBQ = New CCWin.SkinControl.SkinLabel()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -66,21 +66,21 @@ Partial Class frmMain
         Me.btnSZ.Text = "设置"
         Me.btnSZ.UseVisualStyleBackColor = False
         '
-        'SkinButton2
+        'btnGY
         '
-        Me.SkinButton2.BackColor = System.Drawing.Color.Transparent
-        Me.SkinButton2.BaseColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.SkinButton2.ControlState = CCWin.SkinClass.ControlState.Normal
-        Me.SkinButton2.DownBack = Nothing
-        Me.SkinButton2.Font = New System.Drawing.Font("微软雅黑", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.SkinButton2.Location = New System.Drawing.Point(652, 336)
-        Me.SkinButton2.MouseBack = Nothing
-        Me.SkinButton2.Name = "SkinButton2"
-        Me.SkinButton2.NormlBack = Nothing
-        Me.SkinButton2.Size = New System.Drawing.Size(77, 39)
-        Me.SkinButton2.TabIndex = 2
-        Me.SkinButton2.Text = "关于"
-        Me.SkinButton2.UseVisualStyleBackColor = False
+        Me.btnGY.BackColor = System.Drawing.Color.Transparent
+        Me.btnGY.BaseColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.btnGY.ControlState = CCWin.SkinClass.ControlState.Normal
+        Me.btnGY.DownBack = Nothing
+        Me.btnGY.Font = New System.Drawing.Font("微软雅黑", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.btnGY.Location = New System.Drawing.Point(652, 336)
+        Me.btnGY.MouseBack = Nothing
+        Me.btnGY.Name = "btnGY"
+        Me.btnGY.NormlBack = Nothing
+        Me.btnGY.Size = New System.Drawing.Size(77, 39)
+        Me.btnGY.TabIndex = 2
+        Me.btnGY.Text = "关于"
+        Me.btnGY.UseVisualStyleBackColor = False
         '
         'btnKS
         '
@@ -189,7 +189,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.gpDCQ)
         Me.Controls.Add(Me.labBQ)
         Me.Controls.Add(Me.btnKS)
-        Me.Controls.Add(Me.SkinButton2)
+        Me.Controls.Add(Me.btnGY)
         Me.Controls.Add(Me.btnSZ)
         Me.Controls.Add(Me.labXX)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -207,7 +207,7 @@ Partial Class frmMain
     End Sub
     Friend WithEvents labXX As CCWin.SkinControl.SkinLabel
     Friend WithEvents btnSZ As CCWin.SkinControl.SkinButton
-    Friend WithEvents SkinButton2 As CCWin.SkinControl.SkinButton
+    Friend WithEvents btnGY As CCWin.SkinControl.SkinButton
     Friend WithEvents btnKS As CCWin.SkinControl.SkinButton
     Friend WithEvents labBQ As CCWin.SkinControl.SkinLabel
     Friend WithEvents Timer1 As System.Windows.Forms.Timer

@@ -200,7 +200,7 @@ Public Class frmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub 显示关于(sender As Object, e As EventArgs) Handles SkinButton2.Click
+    Private Sub 显示关于(sender As Object, e As EventArgs) Handles btnGY.Click
         Dim frm As New frmGY
         frm.ShowDialog()
         ' A form shown with ShowDialog is not disposed when it closes.

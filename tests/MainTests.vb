@@ -76,7 +76,7 @@ Public Class MainTests
     <Fact>
     Public Sub 启动显示主窗口和背景()
         Assert.Equal({"000", "带抽取", "已抽取", "设置", "开始", "关于"},
-                     {frm.labBQ.Text, frm.gpDCQ.Text, frm.gpYCQ.Text, frm.btnSZ.Text, frm.btnKS.Text, frm.SkinButton2.Text})
+                     {frm.labBQ.Text, frm.gpDCQ.Text, frm.gpYCQ.Text, frm.btnSZ.Text, frm.btnKS.Text, frm.btnGY.Text})
         Assert.Null(frm.BackgroundImage)
         Dim bmp = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RptRes", "照片背景.bmp")
         Using b As New Bitmap(4, 4)
@@ -104,7 +104,7 @@ Public Class MainTests
 
     <Fact>
     Public Sub 关于以模态窗口打开()
-        Assert.IsType(Of frmGY)(点击并关闭对话框(frm.SkinButton2))
+        Assert.IsType(Of frmGY)(点击并关闭对话框(frm.btnGY))
         Assert.True(frm.Visible)
     End Sub
 
