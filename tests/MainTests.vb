@@ -46,8 +46,8 @@ Public Class MainTests
     ''' <summary>Presses 开始 and lets the entries flash for a while.</summary>
     Private Sub 开始()
         frm.btnKS.PerformClick()
-        Dim bis = Now.AddMilliseconds(300)
-        Do While Now < bis
+        Dim 截止 = Now.AddMilliseconds(300)
+        Do While Now < 截止
             Application.DoEvents()
         Loop
     End Sub
@@ -83,9 +83,9 @@ Public Class MainTests
             b.Save(bmp, Imaging.ImageFormat.Bmp)
         End Using
         Try
-            Using mitBild As New frmMain
-                mitBild.Show()
-                Assert.NotNull(mitBild.BackgroundImage)
+            Using 有背景 As New frmMain
+                有背景.Show()
+                Assert.NotNull(有背景.BackgroundImage)
             End Using
         Finally
             File.Delete(bmp)
